@@ -189,6 +189,8 @@ Module EntryPoint
             Application.DoEvents()
         End While
 
+        GetAppDates()
+
         Dim strInputFile As String = ""
         strInputFile = TELTANORGlobal.GetCmdLineValue("input-file")
 
@@ -422,7 +424,7 @@ Module EntryPoint
                 ' be rebuilt from the stored record when decrypting.
                 intPosition = Int(Rnd() * 256)
                 strKey = Mid$(strData, lngPos, 1)
-                Mid$(strData, lngPos, 1) = Chr$(Asc(Mid$(strData, lngPos, 1)) Xor intPosition)
+                Mid$(strData, lngPos, 1) = Chr(Asc(Mid$(strData, lngPos, 1)) Xor intPosition)
             Next lngPos
         Catch ex As Exception
 
@@ -559,5 +561,24 @@ Module EntryPoint
 
     End Sub
 
+    ''' <summary>
+    ''' Stores the finance server's answer for GetAppDates: its text, whether it found the record
+    ''' (status 03) and that it came.
+    ''' </summary>
+    Private Sub ProcessGLServerCommands(ByVal sender As Object, ByRef MH As TELTANORSocketProxy.MessageHeaderNET, ByVal strInfo As String, ByVal ServerReqStatus As TELTANORSocketProxy.ServerRequestStatus)
+        strRetMsg = strInfo
+        booValidRecord = (MH.strStatus = "03")
+        booServerResponse = True
+    End Sub
+
+    ''' <summary>
+    ''' Waits, pumping messages, until the flag is set by the answer's handler.
+    ''' </summary>
+    Friend Function ServerResponse(ByRef booResponse As Boolean) As Boolean
+        While Not booResponse
+            Application.DoEvents()
+        End While
+        Return True
+    End Function
 
 End Module

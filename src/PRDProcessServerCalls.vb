@@ -22,7 +22,7 @@ Public NotInheritable Class PRDProcessServerCalls
     ''' (status, value, success and the RET_* file information). The same object is passed in
     ''' and filled in by each server call.
     ''' </summary>
-    Friend Class ServerFileInfo
+    Public Class ServerFileInfo
         Private _FileName As String
         Private _FileExtend As Boolean
         Private _FileLineLength As Integer
