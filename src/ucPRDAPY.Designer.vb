@@ -450,6 +450,7 @@ Partial Class ucPRDAPY
         Me.lstSteps.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lstSteps.FormattingEnabled = True
         Me.lstSteps.ItemHeight = 16
+        Me.lstSteps.Items.AddRange(New Object() {"APYEXTRACT", "APYPRINT"})
         Me.lstSteps.Location = New System.Drawing.Point(6, 26)
         Me.lstSteps.Name = "lstSteps"
         Me.lstSteps.Size = New System.Drawing.Size(158, 84)

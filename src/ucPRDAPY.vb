@@ -351,7 +351,7 @@ Public Class ucPRDAPY
             AddToStatus("lststeps:Getfiles - ServerFileDoCMD ExecuteCommand:" + LogInfo.ExecuteCommand + "  GOOD")
             Dim line As String
             For Each line In LogInfo.FileLines
-                If line.Contains("desc") Then
+                If line.Contains(" desc.") Then
                     lstProfiles.Items.Add(line.Substring(line.IndexOf("desc") + 5))
                     AddToStatus("lststeps:Getfiles - Found file setup:" + line.Substring(line.IndexOf("desc") + 5))
                 End If
@@ -371,7 +371,7 @@ Public Class ucPRDAPY
             Exit Sub
         Else
             m_lstprofilesindexchanged_currentindex = Me.lstProfiles.SelectedIndex
-            DoLoad()
+            If Me.lstProfiles.SelectedIndex > -1 Then DoLoad()
         End If
     End Sub
     Private Function TranslateDirectory(dirIn As String) As String
