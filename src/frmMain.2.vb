@@ -414,7 +414,7 @@ Partial Public Class frmMain
         Me.Close()
     End Sub
 
-    Private Sub AboutTELTANORToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AboutTELTANORToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutTELTANORToolStripMenuItem.Click
         GlobalDialogs.TELTANORAbout.LaunchAbout()
     End Sub
 

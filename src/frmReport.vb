@@ -407,6 +407,10 @@ Public Class frmReport
         End Try
     End Sub
 
+    Private Sub tlStrpBttnRetrieve_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tlStrpBttnRetrieve.Click
+        RetrieveReportParms()
+    End Sub
+
     Private Sub RetrieveReportParms()
         Select Case selTree.ToUpper
             Case "PRDAPY"

@@ -216,7 +216,7 @@ Public Class ucPRDAPY
         Dim sDefString As String
 
         sDefString = New String(Convert.ToChar("N"), 98)
-        Return "fixme"
+        Return sDefString.Insert(CInt(TELTANORClass.UserDiNo) - 1, "Y")
     End Function
 
     Public Shared Sub Send(ByRef msgSend As String)

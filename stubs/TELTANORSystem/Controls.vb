@@ -169,8 +169,7 @@ Namespace Controls
                                      ByVal isUserIDStatusStrip As Boolean, ByVal isUserSecStatusStrip As Boolean,
                                      ByVal isSpringStatusStrip As Boolean, ByVal applicStatusStripMode As TELTANORStatusStripMode,
                                      ByVal formMode As DATA_FORM_MODE)
-            Dim app As Reflection.Assembly = If(Reflection.Assembly.GetEntryAssembly(), Reflection.Assembly.GetExecutingAssembly())
-            If isApplicStatusStrip Then AddPanel("Applic", TELTANORNetBase.TELTANORGlobal.ApplicationFriendlyName & " " & app.GetName.Version.ToString)
+            If isApplicStatusStrip Then AddPanel("Applic", TELTANORNetBase.TELTANORGlobal.ApplicationFriendlyName & " " & _form.GetType.Assembly.GetName.Version.ToString)
             If isConnectionStatusStrip Then AddPanel("Connection", "Server: " & TELTANORNetBase.TELTANORClass.Server)
             If isDistrictStatusStrip Then AddPanel("District", "Dist: " & TELTANORNetBase.TELTANORClass.UserDiNo & " Yr: " & TELTANORNetBase.TELTANORClass.UserYear)
             If isUserIDStatusStrip Then AddPanel("UserID", TELTANORNetBase.TELTANORClass.UserName)

@@ -94,7 +94,7 @@ Namespace TELTANORNetBase.GlobalDialogs
     Public NotInheritable Class TELTANORAbout
         ''' <summary>Shows the program's name and version.</summary>
         Public Shared Sub LaunchAbout()
-            Dim app As Reflection.AssemblyName = Reflection.Assembly.GetEntryAssembly.GetName
+            Dim app As Reflection.AssemblyName = TELTANORClass.MainForm.GetType.Assembly.GetName
             Dim f As New Form With {.Name = "frmAbout", .Text = "About " & ApplicationFriendlyName, .Size = New Size(320, 140),
                                     .FormBorderStyle = FormBorderStyle.FixedDialog, .StartPosition = FormStartPosition.CenterParent}
             f.Controls.Add(New Label With {.Name = "lblAbout", .Dock = DockStyle.Fill, .TextAlign = ContentAlignment.MiddleCenter,

@@ -41,7 +41,7 @@ Namespace TELTANORNetBase
     ''' <summary>The signed-on user, from the sign-on data.</summary>
     Public NotInheritable Class TELTANORClass
         Private Shared _signOn As Dictionary(Of String, String)
-        Private Shared _mainForm As Form
+        Friend Shared MainForm As Form
 
         Friend Shared Function SignOnValue(ByVal key As String) As String
             If _signOn Is Nothing Then _signOn = ReadKeyValues(DataPath("signon"))
@@ -82,7 +82,7 @@ Namespace TELTANORNetBase
         End Property
 
         Public Shared Sub RegisterMainForm(ByVal form As Form)
-            _mainForm = form
+            MainForm = form
         End Sub
 
         Public Shared Function GetServerPortFromModuleName(ByVal system As String, ByVal moduleName As String, ByVal defaultPort As String) As String
@@ -99,7 +99,7 @@ Namespace TELTANORNetBase
         End Function
 
         Public Shared Sub TELTANORCloseQCC()
-            _mainForm = Nothing
+            MainForm = Nothing
         End Sub
     End Class
 
