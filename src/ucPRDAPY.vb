@@ -311,6 +311,26 @@ Public Class ucPRDAPY
             MsgBox("Profile name already used, please try again with a new name", MsgBoxStyle.Exclamation, "Enter New Profile Name")
             Exit Sub
         End If
+        If newName.Length = 0 Then Exit Sub
+        Dim oldName As String = lstProfiles.Items(lstProfiles.SelectedIndex).ToString
+        Dim dirs As New List(Of String) From {_RootDirectoryData}
+        For Each stepName As Object In lstSteps.Items
+            dirs.Add(_RootDirectoryData & stepName.ToString.ToLower & "/")
+        Next
+        For Each dirName As String In dirs
+            For Each pattern As String In New String() {"#.desc", "#.prereq", "#.rules", "#.parms", "#.jcl", "#.reset", "desc.#", "parms.#", "jcl.#"}
+                Dim sfi As New PRDProcessServerCalls.ServerFileInfo With {.FileName = dirName & pattern.Replace("#", oldName)}
+                If PRDProcessServerCalls.ServerFileRead(sfi) Then
+                    sfi.FileName = dirName & pattern.Replace("#", newName)
+                    If PRDProcessServerCalls.ServerFileWrite(sfi) = False Then MsgBox("Fail to copy to:" & sfi.FileName)
+                    AddToStatus("btnCopy: Copied to:" + sfi.FileName)
+                End If
+            Next
+        Next
+        Dim sfiProfiles As New PRDProcessServerCalls.ServerFileInfo With {.FileName = _RootDirectoryData & "profiles", .FileExtend = True}
+        sfiProfiles.FileLineAdd("profile " & newName)
+        If PRDProcessServerCalls.ServerFileWrite(sfiProfiles) = False Then MsgBox("Fail to add profile to:" & sfiProfiles.FileName)
+        lstProfiles.Items.Add(newName)
     End Sub
     Function CleanInput(strIn As [String]) As [String]
         ' Replace invalid characters with empty strings.
