@@ -339,6 +339,7 @@ Public Class ucFileMaint
             If PRDProcessServerCalls.ServerReadFileInfo(_sfi) = True Then
                 btnShowInfo.Enabled = True
             End If
+            btnUndo.Enabled = True
 
 
             Return True
@@ -592,6 +593,7 @@ Public Class ucFileMaint
     End Function
     Private Sub btnUndo_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnUndo.Click
 
+        LoadLines()
         MsgBox("Undo changes")
 
     End Sub
