@@ -495,6 +495,7 @@ Public Class ucPRDAPY
             fmJCLOriginal.CanModifyText = True
         End If
         m_dostuff = False
+        dgvSteps.Rows.Clear()
         dgvSteps.Rows.Add("APYEXTRACT")
         dgvSteps.Rows.Add("APYPRINT")
 
