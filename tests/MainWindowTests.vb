@@ -28,6 +28,7 @@ Public Class MainWindowTests
         AppFixture.UI(Sub() prefs.btnDefault.PerformClick())
         Assert.Equal(Color.White.ToArgb, AppFixture.UI(Function() prefs.treeMain.BackColor.ToArgb))
         AppFixture.UI(Sub() prefs.btnCancel.PerformClick())
+        AppFixture.WaitFor(Function() AppFixture.OpenForm("frmPreferences") Is Nothing)
         Assert.Equal(Color.Navy.ToArgb, AppFixture.UI(Function() _main.tvFinance.BackColor.ToArgb))
         Assert.False(AppFixture.UI(Function() _main.tvFinance.Font.Bold))
 
