@@ -345,6 +345,7 @@ Public Class ucPRDAPY
         btnLoad.Enabled = False
 
         'Clear ProfilesList
+        lstProfiles.SelectedIndex = -1
         lstProfiles.Items.Clear()
 
         If PRDProcessServerCalls.ServerFileCMD2FileGetResult(LogInfo, True, False, True) Then
