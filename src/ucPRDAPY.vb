@@ -586,7 +586,7 @@ Public Class ucPRDAPY
         'clear the JCL view
         fmJCLLaunch.FileLines.Clear()
         'Copy the ORIGINAL values for each record in the base records
-        fmJCLLaunch.FileLines = fmJCLOriginal.FileLines.GetRange(0, fmJCLOriginal.FileLines.Count)
+        fmJCLLaunch.FileLines = New ArrayList(fmJCLOriginal.FileLines)
         'Search for $KEY_STRING values and replace with variable content
         fmJCLLaunch.ReplaceParm("$PP_PARMS", "parms." & lstProfiles.Items(lstProfiles.SelectedIndex).ToString)
         fmJCLLaunch.ReplaceParm("$PP_GLOBAL", "apy.global")
