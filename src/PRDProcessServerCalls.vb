@@ -1024,7 +1024,7 @@ Public NotInheritable Class PRDProcessServerCalls
         ' The job command is run with output redirected to a file, and that file is left on
         ' the server and returned. Its lines end up in sfi.FileLines, where JobNumber scans
         ' for the "Job #" line.
-        ServerFileCMD2FileGetResult(sfi, True, False, True)
+        ServerFileCMD2FileGetResult(sfi, True, True, True)
         Return sfi.ProcessSuccess
     End Function
 
