@@ -552,6 +552,7 @@ Public Class ucPRDAPY
         End If
         'Remove files unless we don't want to - they are deleted before a new execute.
         fmSTDLIST.FileName = fmJCLLaunch.FileName.TrimEnd.Replace(".jcl", ".std")
+        _sfi_APY_JOB_STDLIST.FileName = fmSTDLIST.RootDirectory & fmSTDLIST.FileName
         fmSTDLIST.DeleteFile()
         fmDebug.FileName = fmJCLLaunch.FileName.TrimEnd.Replace(".jcl", ".debug")
         fmDebug.DeleteFile()
@@ -577,6 +578,9 @@ Public Class ucPRDAPY
     Private Sub btnCheckFileExists_Click(sender As Object, e As EventArgs) Handles btnCheckFileExists.Click
         If PRDProcessServerCalls.ServerFileCheckFileExists(_sfi_APY_JOB_STDLIST) Then
             MsgBox("CheckFileExists returned status:" + _sfi_APY_JOB_STDLIST.ProcessReturnStatus)
+            fmSTDLIST.LoadFile()
+            fmDebug.LoadFile()
+            fmLog.LoadFile()
         End If
     End Sub
 
