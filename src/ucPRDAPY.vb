@@ -573,6 +573,7 @@ Public Class ucPRDAPY
         End If
         'Remove files unless we don't want to - they are deleted before a new execute.
         fmSTDLIST.FileName = fmJCLLaunch.FileName.TrimEnd.Replace(".jcl", ".std")
+        _sfi_APY_JOB_STDLIST.FileName = fmSTDLIST.RootDirectory & fmSTDLIST.FileName
         fmSTDLIST.DeleteFile()
         fmDebug.FileName = fmJCLLaunch.FileName.TrimEnd.Replace(".jcl", ".debug")
         fmDebug.DeleteFile()
@@ -598,6 +599,9 @@ Public Class ucPRDAPY
     Private Sub btnCheckFileExists_Click(sender As Object, e As EventArgs) Handles btnCheckFileExists.Click
         If PRDProcessServerCalls.ServerFileCheckFileExists(_sfi_APY_JOB_STDLIST) Then
             MsgBox("CheckFileExists returned status:" + _sfi_APY_JOB_STDLIST.ProcessReturnStatus)
+            fmSTDLIST.LoadFile()
+            fmDebug.LoadFile()
+            fmLog.LoadFile()
         End If
     End Sub
 
@@ -607,7 +611,7 @@ Public Class ucPRDAPY
         'clear the JCL view
         fmJCLLaunch.FileLines.Clear()
         'Copy the ORIGINAL values for each record in the base records
-        fmJCLLaunch.FileLines = fmJCLOriginal.FileLines.GetRange(0, fmJCLOriginal.FileLines.Count)
+        fmJCLLaunch.FileLines = New ArrayList(fmJCLOriginal.FileLines)
         'Search for $KEY_STRING values and replace with variable content
         fmJCLLaunch.ReplaceParm("$PP_PARMS", "parms." & lstProfiles.Items(lstProfiles.SelectedIndex).ToString)
         fmJCLLaunch.ReplaceParm("$PP_GLOBAL", "apy.global")
