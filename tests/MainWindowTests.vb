@@ -5,8 +5,14 @@ Imports TELTANORSystem.TELTANORNetBase
 Public Class MainWindowTests
     Private ReadOnly _main As JalnoTor.frmMain = JalnoTor.EntryPoint._frmMain
 
+    Private _dialogReturned As Boolean
+
     Private Function OpenPreferences() As JalnoTor.frmPreferences
-        AppFixture.Post(Sub() _main.tsmMainTreeColor.PerformClick())
+        _dialogReturned = False
+        AppFixture.Post(Sub()
+                            _main.tsmMainTreeColor.PerformClick()
+                            _dialogReturned = True
+                        End Sub)
         Dim prefs As Form = Nothing
         AppFixture.WaitFor(Function()
                                prefs = AppFixture.OpenForm("frmPreferences")
@@ -28,7 +34,7 @@ Public Class MainWindowTests
         AppFixture.UI(Sub() prefs.btnDefault.PerformClick())
         Assert.Equal(Color.White.ToArgb, AppFixture.UI(Function() prefs.treeMain.BackColor.ToArgb))
         AppFixture.UI(Sub() prefs.btnCancel.PerformClick())
-        AppFixture.WaitFor(Function() AppFixture.OpenForm("frmPreferences") Is Nothing)
+        AppFixture.WaitFor(Function() _dialogReturned)
         Assert.Equal(Color.Navy.ToArgb, AppFixture.UI(Function() _main.tvFinance.BackColor.ToArgb))
         Assert.False(AppFixture.UI(Function() _main.tvFinance.Font.Bold))
 
