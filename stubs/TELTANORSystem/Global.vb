@@ -35,6 +35,16 @@ Namespace TELTANORNetBase
             Return d
         End Function
 
+        ''' <summary>Writes KEY=value lines, making the file's folder if needed.</summary>
+        Public Sub WriteKeyValues(ByVal file As String, ByVal values As Dictionary(Of String, String))
+            Directory.CreateDirectory(Path.GetDirectoryName(file))
+            Dim lines As New List(Of String)
+            For Each kv As KeyValuePair(Of String, String) In values
+                lines.Add(kv.Key & "=" & kv.Value)
+            Next
+            IO.File.WriteAllLines(file, lines)
+        End Sub
+
         Public Function GetCmdLineValue(ByVal key As String) As String
             Dim value As String = Nothing
             If CmdLineDictionary.TryGetValue(key, value) Then Return value

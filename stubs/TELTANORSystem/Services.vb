@@ -4,7 +4,7 @@
 Namespace TELTANORNetBase
 
     Public Class ProcessPreset
-        Private ReadOnly _tags As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
+        Private _tags As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
 
         Private Shared Function PresetFile(ByVal system As String, ByVal report As String, ByVal a As String, ByVal b As String) As String
             Return DataPath("presets", TELTANORClass.UserName, String.Join(".", system, report, a, b))
@@ -15,22 +15,13 @@ Namespace TELTANORNetBase
         End Sub
 
         Public Sub SaveBulkTags(ByVal system As String, ByVal report As String, ByVal a As String, ByVal b As String)
-            Dim file As String = PresetFile(system, report, a, b)
-            Directory.CreateDirectory(Path.GetDirectoryName(file))
-            Dim lines As New List(Of String)
-            For Each kv As KeyValuePair(Of String, String) In _tags
-                lines.Add(kv.Key & "=" & kv.Value)
-            Next
-            IO.File.WriteAllLines(file, lines)
+            WriteKeyValues(PresetFile(system, report, a, b), _tags)
         End Sub
 
         Public Function GetBulkTags(ByVal system As String, ByVal report As String, ByVal a As String, ByVal b As String) As Boolean
             Dim file As String = PresetFile(system, report, a, b)
             If Not IO.File.Exists(file) Then Return False
-            _tags.Clear()
-            For Each kv As KeyValuePair(Of String, String) In ReadKeyValues(file)
-                _tags(kv.Key) = kv.Value
-            Next
+            _tags = ReadKeyValues(file)
             Return True
         End Function
 

@@ -50,12 +50,7 @@ Namespace TELTANORNetBase
                 If u.Name <> "" Then _settings(u.Section & "." & u.Name) = u.Value
             Next
             _updates.Clear()
-            Directory.CreateDirectory(Path.GetDirectoryName(SettingsFile(_user)))
-            Dim lines As New List(Of String)
-            For Each kv As KeyValuePair(Of String, String) In _settings
-                lines.Add(kv.Key & "=" & kv.Value)
-            Next
-            File.WriteAllLines(SettingsFile(_user), lines)
+            WriteKeyValues(SettingsFile(_user), _settings)
             If XDSCallBack IsNot Nothing Then XDSCallBack.XDS_CB_DoneUpdatingSettings(Nothing)
         End Sub
 
