@@ -8,5 +8,6 @@ here=$(cd "$(dirname "$0")" && pwd)
 run=${JALNOTOR_RUN:-$HOME/.jalnotor-run}
 dotnet build "$here/src/JalnoTor.vbproj" -nologo -v q >/dev/null
 if [ ! -d "$run" ]; then mkdir -p "$run" && cp -R "$here/stubs/data/." "$run/"; fi
+run=$(cd "$run" && pwd)
 export TELTANOR_DATA="$run" PATH="$here/stubs/bin:$PATH"
 exec mono "$here/src/bin/Debug/net48/JalnoTor.exe" "$@"

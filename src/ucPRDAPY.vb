@@ -493,6 +493,10 @@ Public Class ucPRDAPY
             fmStepsDesc.CanModifyText = True
             fmStepsRules.CanModifyText = True
             fmJCLOriginal.CanModifyText = True
+        Else
+            fmStepsDesc.CanModifyText = False
+            fmStepsRules.CanModifyText = False
+            fmJCLOriginal.CanModifyText = False
         End If
         m_dostuff = False
         dgvSteps.Rows.Clear()

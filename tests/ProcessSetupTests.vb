@@ -112,6 +112,31 @@ Public Class ProcessSetupTests
     End Sub
 
     <Fact>
+    Public Sub ATemplateLoadedAfterACopyCannotBeEditedOrSaved()
+        Dim uc As ucPRDAPY = Setup()
+        Show(uc.btnSave)
+        Show(uc.fmStepsDesc)
+        Dim desc As String = Seed("apyextract/template.desc")
+        Try
+            AppFixture.UI(Sub()
+                              uc.lstProfiles.SelectedIndex = 0
+                              uc.lstProfiles.SelectedIndex = 1
+                              Dim tb As Control = uc.fmStepsDesc.txtFile
+                              For Each c As Char In "edited" ' typed as keys (WM_CHAR), as a user types
+                                  GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(tb, New Object() {Message.Create(tb.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)})
+                              Next
+                          End Sub)
+            Assert.Equal(desc, Shown(uc.fmStepsDesc))
+            Assert.True(AppFixture.UI(Function() uc.fmStepsRules.txtFile.ReadOnly AndAlso uc.fmJCLOriginal.txtFile.ReadOnly))
+            AppFixture.UI(Sub() uc.btnSave.PerformClick())
+            Assert.Equal(desc, Seed("apyextract/template.desc"))
+        Finally
+            File.WriteAllText(_root & "apyextract/template.desc", desc & vbLf)
+            AppFixture.UI(Sub() uc.lstProfiles.SelectedIndex = 0)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub CopyCopiesEveryFileOfTheProfileUnderTheNewName()
         Dim uc As ucPRDAPY = Setup()
         Show(uc.btnCopy)

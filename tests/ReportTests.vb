@@ -114,6 +114,15 @@ Public Class ReportTests
         Dim png As String = Directory.GetFiles(Path.Combine(_data, "print"), "frmReport-*.png").Single
         Using image As Drawing.Image = Drawing.Image.FromFile(png)
             Assert.Equal(AppFixture.UI(Function() _report.Size), image.Size)
+            Dim colours As New HashSet(Of Integer)
+            Using bmp As New Drawing.Bitmap(image)
+                For y As Integer = 0 To bmp.Height - 1 Step 3
+                    For x As Integer = 0 To bmp.Width - 1 Step 3
+                        colours.Add(bmp.GetPixel(x, y).ToArgb)
+                    Next
+                Next
+            End Using
+            Assert.True(colours.Count > 2, "the image holds " & colours.Count & " colour(s)")
         End Using
     End Sub
 End Class

@@ -49,11 +49,11 @@ Namespace TELTANORNetBase
     End Class
 
     Public NotInheritable Class TELTANORFormPrinter
-        ''' <summary>Writes the form's image to print/NAME-yyyyMMddHHmmssfff.png in the data folder.</summary>
+        ''' <summary>Writes the form as shown on screen to print/NAME-yyyyMMddHHmmssfff.png in the data folder.</summary>
         Public Shared Sub PrintForm(ByVal form As Form, ByVal flag1 As Boolean, ByVal flag2 As Boolean)
             Directory.CreateDirectory(DataPath("print"))
-            Using bmp As New Bitmap(form.Width, form.Height)
-                form.DrawToBitmap(bmp, New Rectangle(0, 0, form.Width, form.Height))
+            Using bmp As New Bitmap(form.Width, form.Height), g As Graphics = Graphics.FromImage(bmp)
+                g.CopyFromScreen(form.Location, Point.Empty, form.Size)
                 bmp.Save(DataPath("print", form.Name & "-" & Now.ToString("yyyyMMddHHmmssfff") & ".png"), Imaging.ImageFormat.Png)
             End Using
         End Sub
