@@ -115,7 +115,6 @@ Public Class ProcessSetupTests
     Public Sub ATemplateLoadedAfterACopyCannotBeEditedOrSaved()
         Dim uc As ucPRDAPY = Setup()
         Show(uc.btnSave)
-        Show(uc.fmStepsDesc)
         Dim desc As String = Seed("apyextract/template.desc")
         Try
             AppFixture.UI(Sub()
