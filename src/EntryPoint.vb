@@ -73,10 +73,11 @@ Module EntryPoint
                             TELTANORGlobal.CmdLineDictionary.Remove("desc")
                             ' This rebuilds desc from the raw joined arguments: the text between
                             ' "desc=" and the next comma. The +5 skips "desc=" itself. Example:
-                            ' "launchtype=g,desc=Month end,x=1" gives "Month end".
+                            ' "launchtype=g,desc=Month end,x=1" gives "Month end". A comma is added after
+                            ' the arguments, so a desc given last runs to their end.
                             TELTANORGlobal.CmdLineDictionary.Add("desc", _
                                 Join(cmdArgs, " ").ToString.Substring(Join(cmdArgs, " ").ToString.IndexOf("desc=") + 5, _
-                                Join(cmdArgs, " ").ToString.IndexOf(",", Join(cmdArgs, " ").ToString.IndexOf("desc=")) - Join(cmdArgs, " ").ToString.IndexOf("desc=") - 5))
+                                (Join(cmdArgs, " ") & ",").IndexOf(",", Join(cmdArgs, " ").ToString.IndexOf("desc=")) - Join(cmdArgs, " ").ToString.IndexOf("desc=") - 5))
                         Catch ex As Exception
                         End Try
                     End If
@@ -172,11 +173,13 @@ Module EntryPoint
         _GL01TaskInfo.Task_Module = "GLD"
         _GL01TaskInfo.Task_Task = "GENERAL"
         Try
-            ' DoneGettingMF and GetAppDates both read _GL01SocketProxy. If this call throws, the
-            ' proxy is left as Nothing.
+            ' DoneGettingMF and GetAppDates both read _GL01SocketProxy, so without it the program
+            ' cannot go on.
             _GL01SocketProxy = TELTANORSocketProxy.GetAdditionalSocket("FINSOCKET", _GL01TaskInfo, strServer, strPort, _GL01SCB)
             _GL01SocketProxy.TaskInfo = _GL01TaskInfo
         Catch ex As Exception
+            MsgBox("Unable to open the finance socket: " & ex.Message & vbCr & "Shutting down...")
+            End
         End Try
 
         '=========================================================================
@@ -341,9 +344,11 @@ Module EntryPoint
 
                     objDistrict = dctDistrict.Item(strDictKey)
                 Catch ex As Exception
+                    MsgBox("Unable to load the District Master: " & ex.Message & vbCr & "Shutting down...")
+                    End
                 End Try
-                ' This is set outside the Try, so main's wait loop ends even when processing
-                ' throws.
+                ' This is reached only with the district loaded, since a failure above ends the
+                ' program.
                 _ReadyToShowForm = True
 
             Case Else
@@ -372,6 +377,8 @@ Module EntryPoint
 
                     objDistrict = dctDistrict.Item(strDictKey)
                 Catch ex As Exception
+                    MsgBox("Unable to load the District Master: " & ex.Message & vbCr & "Shutting down...")
+                    End
                 End Try
                 _ReadyToShowForm = True
 

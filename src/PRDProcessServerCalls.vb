@@ -534,11 +534,11 @@ Public NotInheritable Class PRDProcessServerCalls
                         _LastExecuted.ProcessReturnStatus = Recs(0).PadRight(10).Substring(0, 10).Trim
                         _LastExecuted.ProcessReturnValue = Recs(0).PadRight(266).Substring(10, 256).Trim
                     End If
-                    _IsProcessing = False
                     ' ProcessSuccess becomes True only when the parsing above finished without
                     ' an exception. A caught exception leaves it False from Clear, and Finally
                     ' still clears _IsProcessing so the caller's wait ends.
                     _LastExecuted.ProcessSuccess = True
+                    _IsProcessing = False
                 Catch TmpExc As Exception
                 Finally
                     _IsProcessing = False
@@ -596,9 +596,9 @@ Public NotInheritable Class PRDProcessServerCalls
         Select Case MH.strStatus
             Case "03" ' Processing
                 Try
-                    _IsProcessing = False
                     _LastExecuted.ProcessReturnStatus = strInfo
                     _LastExecuted.ProcessSuccess = True
+                    _IsProcessing = False
                 Catch TmpExc As Exception
                 Finally
                     _IsProcessing = False
@@ -883,12 +883,12 @@ Public NotInheritable Class PRDProcessServerCalls
         sfi.ProcessReturnStatus = _LastExecuted.ProcessReturnStatus
         sfi.ProcessSuccess = _LastExecuted.ProcessSuccess
         Dim TmpStr As String
-        TmpStr = _LastExecuted.FileLines(0).ToString.PadRight(478)
+        TmpStr = If(_LastExecuted.FileLines.Count > 0, _LastExecuted.FileLines(0).ToString, "").PadRight(478)
         ' Fixed layout of the info record. The name is at 0-255, four 10-character status
         ' fields start at 256, and three 14-character timestamps start at 296. User and group
         ' are 32 characters each from 338 and 370, permissions are at 402, and four
         ' 10-character numbers run from 412 to 451. These string fields are not trimmed and
-        ' keep their padding.
+        ' keep their padding. With no reply line (04, timeout) they are blank and the numbers 0.
         sfi.RET_FullFileName = TmpStr.Substring(0, 256)
         sfi.RET_FINFO_STATUS = TmpStr.Substring(256, 10)
         sfi.RET_FDATE_STATUS = TmpStr.Substring(266, 10)
@@ -954,12 +954,12 @@ Public NotInheritable Class PRDProcessServerCalls
     ''' </summary>
     Private Shared Sub HandleTimeoutFileProcessing(ByVal sender As Object)
         Try
-            RemoveHandler _JS01SCB.NotifyProcessCommand, AddressOf ServerProcessReadFileInfo
-            RemoveHandler _JS01SCB.NotifyProcessCommand, AddressOf ServerFileWriteProcess
-            RemoveHandler _JS01SCB.NotifyProcessCommand, AddressOf ServerFileTranslateNameProcess
-            RemoveHandler _JS01SCB.NotifyProcessCommand, AddressOf ServerFileDeleteProcess
-            RemoveHandler _JS01SCB.NotifyProcessCommand, AddressOf ServerFileSet_Get_EnvProcess
-            RemoveHandler _JS01SCB.NotifyProcessCommand, AddressOf ServerFileReadProcess
+            RemoveHandler _JS01SCB.NotifyReceiveComplete, AddressOf ServerProcessReadFileInfo
+            RemoveHandler _JS01SCB.NotifyReceiveComplete, AddressOf ServerFileWriteProcess
+            RemoveHandler _JS01SCB.NotifyReceiveComplete, AddressOf ServerFileTranslateNameProcess
+            RemoveHandler _JS01SCB.NotifyReceiveComplete, AddressOf ServerFileDeleteProcess
+            RemoveHandler _JS01SCB.NotifyReceiveComplete, AddressOf ServerFileSet_Get_EnvProcess
+            RemoveHandler _JS01SCB.NotifyReceiveComplete, AddressOf ServerFileReadProcess
             RemoveHandler _JS01SCB.NotifyReceiveComplete, AddressOf ServerFileCMD2FileGetResultProcess
             RemoveHandler _JS01SCB.NotifyReceiveComplete, AddressOf ServerFileCheckFileExistsProcess
         Catch ex As Exception
@@ -1045,6 +1045,22 @@ Public NotInheritable Class PRDProcessServerCalls
         , Optional ByVal RedirectToFile As Boolean = False, Optional ByVal LeaveRedirectFileOnServer As Boolean = False _
         , Optional ByVal ReturnRedirectFile As Boolean = False) As Boolean
         Dim cServerData As TELTANORSystem.ConstantsAndStructures.TELTANORDataStructures.ServerCommandInfo = Nothing
+        ' These checks run before the handlers are attached. An empty name or command shows a
+        ' message box and returns False without contacting the server.
+        If (sfi.FileName.Trim().Length < 1) Then
+            MsgBox("ServerFileCMD2FileGetResult:  FileName required")
+            sfi.ProcessSuccess = False
+            Return sfi.ProcessSuccess
+        End If
+
+        ' The request packs FileName as a fixed 250-character field and ExecuteCommand as a
+        ' 500-character one, each padded or cut: the command's 250 characters and, for a
+        ' server job, the STDLIST name that ServerFileExecuteServerJob places at offset 250.
+        If (sfi.ExecuteCommand.Trim().Length < 1) Then
+            MsgBox("ServerFileCMD2FileGetResult:  ExecuteCommand required")
+            sfi.ProcessSuccess = False
+            Return sfi.ProcessSuccess
+        End If
         ' Setup Control For Return From Machine Information
         _JS01SCB.Caching = MySocketCallBack.CACHING_MODE.CACHE_RECORDS
         _JS01SCB.ResetRecords()
@@ -1059,26 +1075,10 @@ Public NotInheritable Class PRDProcessServerCalls
         _JS01TaskInfo.Task_Module = "PRDPROC"
         _JS01SocketProxy.TaskInfo = _JS01TaskInfo
 
-        ' These checks run before sending. An empty name or command shows a message box and
-        ' returns False without contacting the server.
-        If (sfi.FileName.Trim().Length < 1) Then
-            MsgBox("ServerFileCMD2FileGetResult:  FileName required")
-            sfi.ProcessSuccess = False
-            Return sfi.ProcessSuccess
-        End If
-
-        ' The request packs FileName and ExecuteCommand as two fixed 250-character fields,
-        ' each padded or cut; a 300-character command, for example, loses its last 50
-        ' characters.
-        If (sfi.ExecuteCommand.Trim().Length < 1) Then
-            MsgBox("ServerFileCMD2FileGetResult:  ExecuteCommand required")
-            sfi.ProcessSuccess = False
-            Return sfi.ProcessSuccess
-        End If
 
         ' REDIRECT FILENAME , COMMAND
         cServerData = New TELTANORSystem.ConstantsAndStructures.TELTANORDataStructures.ServerCommandInfo(_JS01SocketProxy.TaskInfo, "02", "08", "01", "Y",
-                sfi.FileName.PadRight(250).Substring(0, 250) & sfi.ExecuteCommand.PadRight(250).Substring(0, 250), "NONE", "NONE", sfi.FileLineLength)
+                sfi.FileName.PadRight(250).Substring(0, 250) & sfi.ExecuteCommand.PadRight(500).Substring(0, 500), "NONE", "NONE", sfi.FileLineLength)
         ' REDIRECT OUTPUT TO FILE
         cServerData.MessParm_2_1 = "00"
         ' LEAVE NEW FILE AFTER COMMAND EXECUTE
@@ -1144,6 +1144,11 @@ Public NotInheritable Class PRDProcessServerCalls
     ''' </summary>
     Friend Shared Function ServerFileCheckFileExists(ByRef sfi As ServerFileInfo) As Boolean
         Dim cServerData As TELTANORSystem.ConstantsAndStructures.TELTANORDataStructures.ServerCommandInfo = Nothing
+        If (sfi.FileName.Trim().Length < 1) Then
+            MsgBox("ServerFileCheckFileExists:  FileName required")
+            sfi.ProcessSuccess = False
+            Return sfi.ProcessSuccess
+        End If
         ' Setup Control For Return From Machine Information
         _JS01SCB.Caching = MySocketCallBack.CACHING_MODE.CACHE_RECORDS
         _JS01SCB.ResetRecords()
@@ -1158,11 +1163,6 @@ Public NotInheritable Class PRDProcessServerCalls
 
         _JS01TaskInfo.Task_Module = "PRDPROC"
         _JS01SocketProxy.TaskInfo = _JS01TaskInfo
-        If (sfi.FileName.Trim().Length < 1) Then
-            MsgBox("ServerFileCheckFileExists:  FileName required")
-            sfi.ProcessSuccess = False
-            Return sfi.ProcessSuccess
-        End If
         ' The name is sent as a fixed 250-character field, padded or cut, with a record size
         ' of 250.
         cServerData = New TELTANORSystem.ConstantsAndStructures.TELTANORDataStructures.ServerCommandInfo(_JS01SocketProxy.TaskInfo, "02", "09", "01", "Y",

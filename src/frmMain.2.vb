@@ -143,6 +143,7 @@ Partial Public Class frmMain
 
     Private Sub UpdateProgressinStatusBar(ByVal sender As Object, ByVal progress As Integer, ByVal MSG As String)
 
+        RemoveHandler _GL01SSCB.CloseProgress, AddressOf CloseProgressInStatusBar
         AddHandler _GL01SSCB.CloseProgress, AddressOf CloseProgressInStatusBar
         tspStatus.Value = progress
 
@@ -159,6 +160,7 @@ Partial Public Class frmMain
     Private Sub CloseProgressInStatusBar(ByVal sender As Object)
 
         RemoveHandler _GL01SSCB.Progress, AddressOf UpdateProgressinStatusBar
+        RemoveHandler _GL01SSCB.CloseProgress, AddressOf CloseProgressInStatusBar
         AddHandler _GL01SSCB.StartProgress, AddressOf StartProgressInStatusBar
         tspStatus.Visible = False
 
@@ -220,7 +222,7 @@ Partial Public Class frmMain
             frmReport.TopMost = False
 
         Catch ex As Exception
-
+            MsgBox("Unable to open " & SelectedTree & ": " & ex.Message, MsgBoxStyle.Critical, "Select Form")
         Finally
             ' The Finally also runs after the Exit Sub in Case Else, so the progress display is
             ' closed on every path.

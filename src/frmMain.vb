@@ -17,6 +17,7 @@ Partial Public Class frmMain
             ' Disposing the container also releases every component registered in it.
             components.Dispose()
         End If
+        MyBase.Dispose(disposing)
     End Sub
 
     'Required by the Windows Form Designer

@@ -77,11 +77,14 @@ Public Class frmPreferences
 			Me.treeMain.ForeColor = _TreeForeColor
 			Me.btnMainTreeBackColor.BackColor = _TreeBackColor
 			Me.btnMainTreeForeColor.BackColor = _TreeForeColor
+			' A font this preview made before is released once replaced; the inherited one is not.
+			Dim oldFont As Font = Me.treeMain.Font
 			If Me.chkMainTreeBold.Checked Then
 				Me.treeMain.Font = New Font(Me.treeMain.Font, FontStyle.Bold)
 			Else
 				Me.treeMain.Font = New Font(Me.treeMain.Font, FontStyle.Regular)
 			End If
+			If oldFont IsNot Me.Font Then oldFont.Dispose()
 
 		Catch ex As Exception
 
@@ -102,6 +105,7 @@ Public Class frmPreferences
 		Try
 			EntryPoint._frmMain.SetTreeColors()
 		Catch ex As Exception
+			MsgBox("The main tree colours could not be applied: " & ex.Message, MsgBoxStyle.Exclamation, "Tree Colors")
 
 		Finally
 			' This runs even if applying fails, so pending messages are processed before this form

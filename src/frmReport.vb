@@ -203,7 +203,7 @@ Public Class frmReport
                 System.Windows.Forms.Application.DoEvents()
             End While
         Catch ex As Exception
-            'swallow
+            MsgBox("Submit failed: " & ex.Message, MsgBoxStyle.Critical, "Submit")
         Finally
             booRunning = False
         End Try
@@ -250,7 +250,7 @@ Public Class frmReport
     Private Sub HandleTimeoutJS01SCB(ByVal sender As Object)
 
         Try
-            RemoveHandler _JS01SCB.NotifyProcessCommand, AddressOf ProcessReport
+            RemoveHandler _JS01SCB.NotifyReceiveComplete, AddressOf ProcessReport
         Catch ex As Exception
         End Try
 
@@ -268,7 +268,7 @@ Public Class frmReport
         If Trim(strInfo) = "Done" Then
 
             Try
-                RemoveHandler _JS01SCB.NotifyProcessCommand, AddressOf ProcessReport
+                RemoveHandler _JS01SCB.NotifyReceiveComplete, AddressOf ProcessReport
             Catch ex As Exception
             End Try
 
@@ -294,7 +294,8 @@ Public Class frmReport
 
                             Case "02", "03"
                                 _IsProcessing = False
-                                End
+                                MsgBox("The server ended the request: " & Trim(strInfo), MsgBoxStyle.Critical, "Launch Job")
+                                RemoveHandler _JS01SCB.NotifyReceiveComplete, AddressOf ProcessReport
                         End Select
                 End Select
             Case "03"
@@ -334,8 +335,9 @@ Public Class frmReport
         Next
 
         intJobScriptEntries = intJobScriptEntries + CInt(aa)
-        ' The handler is dropped after each reply, and Submit adds it again for the next request.
-        RemoveHandler _JS01SCB.NotifyReceiveComplete, AddressOf ProcessReport
+        ' The handler is dropped after the launch reply, the last of a submit's replies, and Submit
+        ' adds it again for the next request.
+        If MH.strCmd = "03" AndAlso MH.strOption = "00" Then RemoveHandler _JS01SCB.NotifyReceiveComplete, AddressOf ProcessReport
     End Sub
     Public Shared holdJobScript(1) As String
     ''' <summary>
@@ -393,16 +395,16 @@ Public Class frmReport
         Try
             With PRDAPY
                 Preset.AddBulkTagValue("RepTitl", .qtxtReptTitle.Text, False)
-                ' Written as MM/dd/yyyy and read back with Date.TryParse, so the read side parses
-                ' with the current culture.
-                Preset.AddBulkTagValue("DateFrom", .qdatFromDate.DateOnScreen.ToString("MM/dd/yyyy"), False)
+                ' Written as MM/dd/yyyy and read back with Date.TryParse, both in the invariant
+                ' culture, so the machine's culture changes neither side.
+                Preset.AddBulkTagValue("DateFrom", .qdatFromDate.DateOnScreen.ToString("MM/dd/yyyy", Globalization.CultureInfo.InvariantCulture), False)
             End With
 
             ' RetrievePRDAPY reads the same tag names under the same key, PRDAPY/00/0001. Renaming
             ' either side breaks the round trip.
             Preset.SaveBulkTags(PresetSystem, "PRDAPY", "00", "0001")
         Catch ex As Exception
-
+            MsgBox("Presets were not saved: " & ex.Message, MsgBoxStyle.Critical, "Save")
         Finally
         End Try
     End Sub
@@ -431,7 +433,7 @@ Public Class frmReport
                     Dim cu1 As Date
                     ' cu1 is a Date, so IsDate is always true and TryParse always runs. A failed
                     ' parse leaves cu1 at Date.MinValue.
-                    If IsDate(cu1) Then Call Date.TryParse(datfrom1, cu1)
+                    If IsDate(cu1) Then Call Date.TryParse(datfrom1, Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, cu1)
                     ' The range check keeps a failed or out-of-range date off the control, leaving
                     ' its current value.
                     If cu1 >= .qdatFromDate.MinDate AndAlso cu1 <= .qdatFromDate.MaxDate Then .qdatFromDate.Value = cu1
@@ -591,13 +593,13 @@ Public Class frmReport
 #End Region
 
     ''' <summary>
-    ''' Designed to act once, 4000 ms after the form opens. If _PRDAPY is not created yet, the
-    ''' exception is swallowed and the timer stays on, so it tries again on the next tick.
+    ''' Designed to act once, 4000 ms after the form opens. Without a report control (a selection
+    ''' other than PRDAPY) there is no step to select, and the form still leaves the top.
     ''' </summary>
     Private Sub tmrTopMost_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrTopMost.Tick
         'LOAD_COMBO_AND_SELECT_1ST_ITEM
         Try
-            If _PRDAPY.lstSteps.Items.Count > 0 Then _PRDAPY.lstSteps.SelectedIndex = 0
+            If _PRDAPY IsNot Nothing AndAlso _PRDAPY.lstSteps.Items.Count > 0 Then _PRDAPY.lstSteps.SelectedIndex = 0
 
             Me.TopMost = False
             tmrTopMost.Enabled = False

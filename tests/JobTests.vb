@@ -66,6 +66,11 @@ Public Class JobTests
         Assert.Matches("^\d{5}$", JobNumber())
         AppFixture.WaitFor(Function() File.Exists(job & ".std"))
         Assert.Contains("APY apyextract for: job test", File.ReadAllText(job & ".std"))
+
+        ' A STDLIST name of the caller's own reaches the job.
+        Dim named As New JalnoTor.PRDProcessServerCalls.ServerFileInfo With {.FileName = job & ".jcl", .FileNameSTDLIST = job & ".named"}
+        Assert.True(AppFixture.UI(Function() JalnoTor.PRDProcessServerCalls.ServerFileExecuteServerJob(named, False)))
+        AppFixture.WaitFor(Function() File.Exists(job & ".named"), 10)
     End Sub
 
     <Fact>

@@ -104,5 +104,29 @@ Public Class MainWindowTests
                       End Sub)
         Assert.True(shownDuringRequest)
         Assert.False(AppFixture.UI(Function() _main.tspStatus.Visible))
+
+        ' Runs with several progress events leave one start handler and no close handler behind.
+        Dim sscb As JalnoTor.MyServerStatusCallBack = JalnoTor.EntryPoint._GL01SSCB
+        Dim handlers As Func(Of String, Integer) =
+            Function(name) If(CType(GetType(JalnoTor.MyServerStatusCallBack).GetField(name & "Event", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(sscb), [Delegate])?.GetInvocationList.Length, 0)
+        AppFixture.UI(Sub()
+                          For run As Integer = 1 To 2
+                              sscb.NotifyStartProgress(Me)
+                              For pct As Integer = 30 To 90 Step 30
+                                  sscb.NotifyProgress(Me, pct, "")
+                              Next
+                              sscb.NotifyCloseProgress(Me)
+                          Next
+                      End Sub)
+        Assert.Equal(1, handlers("StartProgress"))
+        Assert.Equal(0, handlers("CloseProgress"))
+    End Sub
+
+    <Fact>
+    Public Sub DisposingAMainWindowReleasesItsControls()
+        Dim other As JalnoTor.frmMain = AppFixture.UI(Function() New JalnoTor.frmMain)
+        AppFixture.UI(Sub() other.Dispose())
+        Assert.True(other.IsDisposed)
+        Assert.True(other.tvFinance.IsDisposed)
     End Sub
 End Class

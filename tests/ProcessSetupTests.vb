@@ -232,7 +232,7 @@ Public Class ProcessSetupTests
     End Sub
 
     <Fact>
-    Public Sub FileServiceReadsMissingLongAndWrittenFiles()
+    Public Sub FileServiceReadsMissingLongWrittenAndTimedOutFiles()
         Dim name As String = Path.Combine(_app.DataDir, "tmp", "servicetest")
         Assert.False(AppFixture.UI(Function() PRDProcessServerCalls.ServerFileRead(New Sfi With {.FileName = name})))
 
@@ -252,6 +252,20 @@ Public Class ProcessSetupTests
         Assert.Equal(101, File.ReadAllLines(name).Length)
         AppFixture.UI(Function() PRDProcessServerCalls.ServerFileWrite(New Sfi With {.FileName = name, .FileLines = New ArrayList From {"only"}}))
         Assert.Equal({"only"}, File.ReadAllLines(name))
+
+        ' The server times out before its reply comes: the late reply is not taken.
+        Dim timesOut As MyServerStatusCallBack.StartProgressEventHandler = Sub(s) EntryPoint._JS01SCB.SCK_CB_ServerTimedOut(s)
+        Dim late As New Sfi With {.FileName = name}
+        Assert.False(AppFixture.UI(Function()
+                                       AddHandler EntryPoint._JS01SSCB.StartProgress, timesOut
+                                       Dim ok As Boolean = PRDProcessServerCalls.ServerFileRead(late)
+                                       RemoveHandler EntryPoint._JS01SSCB.StartProgress, timesOut
+                                       Return ok
+                                   End Function))
+        Assert.Empty(late.FileLines)
         File.Delete(name)
+        Dim info As New Sfi With {.FileName = name}
+        Assert.False(AppFixture.UI(Function() PRDProcessServerCalls.ServerReadFileInfo(info)))
+        Assert.Equal(0, info.RET_FSIZE_NUM_BYTES)
     End Sub
 End Class

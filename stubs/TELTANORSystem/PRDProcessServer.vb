@@ -120,11 +120,14 @@ Namespace TELTANORNetBase
             Return Records(request, New String() {record}, 478, "Info")
         End Function
 
-        ''' <summary>Runs the command with /bin/sh, its output appended to the redirect file, and answers that file's lines.</summary>
+        ''' <summary>Runs the command with /bin/sh, its output appended to the redirect file, and answers that file's lines.
+        ''' A STDLIST name after the command (a server job's) is handed to it as $STDLIST.</summary>
         Private Function Command(ByVal request As ServerCommandInfo) As List(Of ServerReply)
-            Dim data As String = request.Data.PadRight(500)
+            Dim data As String = request.Data.PadRight(750)
             Dim redirect As String = data.Substring(0, 250).Trim
             Dim cmd As String = data.Substring(250, 250).Trim
+            Dim stdlist As String = data.Substring(500, 250).Trim
+            If stdlist <> "" Then cmd = "STDLIST='" & stdlist.Replace("'", "'\''") & "'; export STDLIST; " & cmd
             Directory.CreateDirectory(Path.GetDirectoryName(redirect))
             RunShell("( " & cmd & " ) >> '" & redirect.Replace("'", "'\''") & "' 2>&1")
             Dim lines() As String = If(File.Exists(redirect), File.ReadAllLines(redirect), New String() {})
