@@ -78,14 +78,15 @@ Public Class ucDistricts
         Try
             For DistCnt As Integer = 1 To 99
                 If Mid(DistStr, DistCnt, 1) = "Y" Then
-                    SelectedDist.Add(CStr(DistCnt))
+                    SelectedDist.Add(ZeroPad(CStr(DistCnt), 2))
                 End If
             Next
             Dim item As Object
             For Each item In SelectedDist
                 Dim I As Integer
                 I = qlstBxFrom.FindString(item.ToString() & " - ")
-                If Not I = -1 Then
+                ' As with Add, a district already in the selected list is not added again.
+                If Not I = -1 AndAlso qlstBxTo.FindString(item.ToString() & " - ") = -1 Then
                     qlstBxTo.Items.Add(qlstBxFrom.Items(I))
                 End If
             Next item

@@ -28,7 +28,8 @@ Public Class ucFileMaint
                 Dim Sfi As New PRDProcessServerCalls.ServerFileInfo
                 Sfi.FileName = Value
                 If PRDProcessServerCalls.ServerFileTranslateName(Sfi) = True Then
-                    _RootDirectory = Sfi.ProcessReturnValue
+                    ' The translated name comes back padded to the record width.
+                    _RootDirectory = Sfi.ProcessReturnValue.TrimEnd
 
                     RaiseEvent myAddStatus(Me, "ucfilemaint SetRootDirectory:" & Sfi.FileName & " After good translate")
 
@@ -38,8 +39,9 @@ Public Class ucFileMaint
 
                     _RootDirectory = ""
                 End If
+            Else
+                _RootDirectory = Value
             End If
-            _RootDirectory = Value
         End Set
     End Property
 
@@ -207,6 +209,7 @@ Public Class ucFileMaint
         ' Each assignment to txtFile.Text above raises TextChanged, which sets _Dirty to True.
         ' This reset has to come after the loop so that freshly loaded text counts as clean.
         _Dirty = False
+        Return True
 
     End Function
 
@@ -372,6 +375,7 @@ Public Class ucFileMaint
 
         If PRDProcessServerCalls.ServerFileWrite(_sfi) = True Then
             RaiseEvent myAddStatus(Me, "Savefile lines:" & _sfi.FileLines.Count)
+            _Dirty = False
             Return True
         Else
             Return False

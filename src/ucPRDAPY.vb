@@ -304,7 +304,7 @@ Public Class ucPRDAPY
 
     Private Sub btnCopy_Click(sender As Object, e As EventArgs) Handles btnCopy.Click
         Dim newName As String
-        newName = InputBox("Enter the new Profile Name", "Copy current Profile", Now.ToString("yymmddhhmmss") + "_ProfileName")
+        newName = InputBox("Enter the new Profile Name", "Copy current Profile", Now.ToString("yyMMddhhmmss") + "_ProfileName")
         newName = CleanInput(newName)
         If newName.Length > 30 Then newName = newName.Substring(0, 30)
         If lstProfiles.Items.Contains(newName) Then
@@ -514,24 +514,27 @@ Public Class ucPRDAPY
         If fmStepsDesc.Dirty = True Then
             If fmStepsDesc.SaveFile() = False Then
                 MsgBox("Fail to load desc:" & fmStepsDesc.FileName)
+            Else
+                fmStepsDesc.Dirty = False
             End If
         End If
         'Save JCL original
         If fmJCLOriginal.Dirty = True Then
             If fmJCLOriginal.SaveFile() = False Then
                 MsgBox("Fail to load JCL Original:" & fmJCLOriginal.FileName)
+            Else
+                fmJCLOriginal.Dirty = False
             End If
         End If
         'Save Rules
         If fmStepsRules.Dirty = True Then
             If fmStepsRules.SaveFile() = False Then
                 MsgBox("Fail to load Rules:" & fmStepsRules.FileName)
+            Else
+                fmStepsRules.Dirty = False
             End If
         End If
 
-        fmStepsDesc.Dirty = False
-        fmJCLOriginal.Dirty = False
-        fmStepsRules.Dirty = False
         LockUnlockControls(Me, False, True)
         m_dostuff = False
     End Sub
@@ -574,6 +577,7 @@ Public Class ucPRDAPY
         'For XPUT 100612
         If Not fmJCLLaunch.SaveFile Then
             MsgBox("Fail to save JCL:" & fmJCLLaunch.FileName)
+            Exit Sub
         End If
         'Remove files unless we don't want to - they are deleted before a new execute.
         fmSTDLIST.FileName = fmJCLLaunch.FileName.TrimEnd.Replace(".jcl", ".std")

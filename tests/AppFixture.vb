@@ -50,6 +50,16 @@ Public Class AppFixture
         JalnoTor.EntryPoint._frmMain.BeginInvoke(a)
     End Sub
 
+    ''' <summary>Posts a; the function returned tells whether a has finished, modal windows and all.</summary>
+    Public Shared Function PostTracked(ByVal a As Action) As Func(Of Boolean)
+        Dim finished As Boolean
+        Post(Sub()
+                 a()
+                 finished = True
+             End Sub)
+        Return Function() finished
+    End Function
+
     Public Shared Sub WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 30)
         Dim limit As Date = Now.AddSeconds(seconds)
         While Not condition()

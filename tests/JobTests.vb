@@ -71,6 +71,18 @@ Public Class JobTests
         Dim named As New JalnoTor.PRDProcessServerCalls.ServerFileInfo With {.FileName = job & ".jcl", .FileNameSTDLIST = job & ".named"}
         Assert.True(AppFixture.UI(Function() JalnoTor.PRDProcessServerCalls.ServerFileExecuteServerJob(named, False)))
         AppFixture.WaitFor(Function() File.Exists(job & ".named"), 10)
+
+        ' A script that cannot be saved is not launched, and the last results stay.
+        UpdateJCL(False, False)
+        job = Path.Combine(_stepDir, AppFixture.UI(Function() _uc.fmJCLLaunch.FileName).Replace(".jcl", ""))
+        File.Delete(job & ".jcl")
+        Directory.CreateDirectory(job & ".jcl")
+        File.WriteAllText(job & ".std", "old")
+        Dim clicked As Func(Of Boolean) = AppFixture.PostTracked(Sub() _uc.btnLaunch.PerformClick())
+        Assert.StartsWith("Fail to save JCL:", AppFixture.TakeMessage())
+        AppFixture.WaitFor(clicked)
+        Assert.Equal("old", File.ReadAllText(job & ".std"))
+        Directory.Delete(job & ".jcl")
     End Sub
 
     <Fact>

@@ -103,12 +103,30 @@ Public Class ProcessSetupTests
         Assert.Equal(desc & vbLf & "edited", Seed("apyextract/copy1.desc"))
         Assert.Equal(jcl & vbLf & "# edited", Seed("apyextract/jcl.copy1"))
         Assert.Equal(rulesTime, File.GetLastWriteTime(_root & "apyextract/copy1.rules"))
+
+        ' A save that fails keeps the edit, so the next Save writes it.
+        Dim descFile As String = _root & "apyextract/copy1.desc"
+        AppFixture.UI(Sub() uc.fmStepsDesc.txtFile.AppendText(vbLf & "again"))
+        File.Delete(descFile)
+        Directory.CreateDirectory(descFile)
+        Dim saved As Func(Of Boolean) = AppFixture.PostTracked(Sub() uc.btnSave.PerformClick())
+        Assert.StartsWith("Fail to load desc:", AppFixture.TakeMessage())
+        AppFixture.WaitFor(saved)
+        Directory.Delete(descFile)
+        AppFixture.UI(Sub() uc.btnSave.PerformClick())
+        Assert.Equal(desc & vbLf & "edited" & vbLf & "again", Seed("apyextract/copy1.desc"))
+
+        Assert.False(AppFixture.UI(Function()
+                                       uc.fmStepsDesc.Contents = desc
+                                       uc.fmStepsDesc.SaveFile()
+                                       Return uc.fmStepsDesc.Dirty
+                                   End Function))
         AppFixture.UI(Sub()
-                          uc.fmStepsDesc.Contents = desc
                           uc.fmJCLOriginal.Contents = jcl
                           uc.btnSave.PerformClick()
                       End Sub)
         Assert.Equal(desc, Seed("apyextract/copy1.desc"))
+        Assert.Equal(jcl, Seed("apyextract/jcl.copy1"))
     End Sub
 
     <Fact>
@@ -192,6 +210,14 @@ Public Class ProcessSetupTests
         AppFixture.Post(Sub() fm.btnUndo.PerformClick())
         Assert.Equal("Undo changes", AppFixture.TakeMessage())
         Assert.Equal(Seed("apyextract/copy1.rules"), Shown(fm))
+
+        ' A root is kept as the server translates it.
+        Assert.Equal(_app.DataDir & "/data/", AppFixture.UI(Function()
+                                                                Using other As New ucFileMaint
+                                                                    other.RootDirectory = "$TELTANOR_DATA/data"
+                                                                    Return other.RootDirectory
+                                                                End Using
+                                                            End Function))
     End Sub
 
     <Fact>
@@ -219,6 +245,8 @@ Public Class ProcessSetupTests
                           d.btnAdd.PerformClick()
                       End Sub)
         Assert.Equal(All & "|" & L, lists())
+        AppFixture.UI(Function() d.SetDists("YY"))
+        Assert.Equal(All & "|" & L & "," & H, lists())
     End Sub
 
     <Fact>

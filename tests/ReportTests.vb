@@ -54,37 +54,33 @@ Public Class ReportTests
     <Fact>
     Public Sub RepliesUpToTheLaunchReplyAreReportedToTheUser()
         Dim scb As JalnoTor.MySocketCallBack = JalnoTor.EntryPoint._JS01SCB
-        Dim served As Boolean
         ' As Submit does: listen on the socket, then the server's replies come.
-        Dim serve As Action(Of Action) = Sub(replies)
-                                             served = False
-                                             AppFixture.Post(Sub()
-                                                                 scb.Caching = JalnoTor.MySocketCallBack.CACHING_MODE.CACHE_RECORDS
-                                                                 AddHandler scb.NotifyReceiveComplete, AddressOf _report.ProcessReport
-                                                                 replies()
-                                                                 served = True
-                                                             End Sub)
-                                         End Sub
+        Dim serve As Func(Of Action, Func(Of Boolean)) =
+            Function(replies) AppFixture.PostTracked(Sub()
+                                                         scb.Caching = JalnoTor.MySocketCallBack.CACHING_MODE.CACHE_RECORDS
+                                                         AddHandler scb.NotifyReceiveComplete, AddressOf _report.ProcessReport
+                                                         replies()
+                                                     End Sub)
         Dim reply As Action(Of String, String, String) =
             Sub(cmd, opt, info) scb.SCK_CB_ProcessCommand(JalnoTor.EntryPoint._JS01SocketProxy,
                 New TELTANORSystem.TELTANORNetBase.TELTANORSocketProxy.MessageHeaderNET With {.strCmd = cmd, .strOption = opt, .strStatus = "03", .strRec_Size = "128"},
                 info, TELTANORSystem.TELTANORNetBase.TELTANORSocketProxy.ServerRequestStatus.Complete)
-        serve(Sub() JalnoTor.EntryPoint._JS01SocketProxy.SendCommand(New ServerCommandInfo(JalnoTor.EntryPoint._JS01SocketProxy.TaskInfo, "03", "01", "00", "Y", "PRD100ST".PadRight(72) & "0009short")))
+        Dim served As Func(Of Boolean) = serve(Sub() JalnoTor.EntryPoint._JS01SocketProxy.SendCommand(New ServerCommandInfo(JalnoTor.EntryPoint._JS01SocketProxy.TaskInfo, "03", "01", "00", "Y", "PRD100ST".PadRight(72) & "0009short")))
         Assert.Equal("Error launching Job!", AppFixture.TakeMessage())
-        AppFixture.WaitFor(Function() served)
+        AppFixture.WaitFor(served)
 
         ' The job script comes before the launch reply.
-        serve(Sub()
-                  reply("03", "01", "PRD100ST")
-                  reply("03", "00", "Job #00099")
-              End Sub)
+        served = serve(Sub()
+                           reply("03", "01", "PRD100ST")
+                           reply("03", "00", "Job #00099")
+                       End Sub)
         Assert.Equal("Job launched: Job #00099", AppFixture.TakeMessage())
-        AppFixture.WaitFor(Function() served)
+        AppFixture.WaitFor(served)
 
         ' The server ends the request: the user is told and the program goes on.
-        serve(Sub() reply("01", "01", "Request cancelled"))
+        served = serve(Sub() reply("01", "01", "Request cancelled"))
         Assert.Equal("The server ended the request: Request cancelled", AppFixture.TakeMessage())
-        AppFixture.WaitFor(Function() served)
+        AppFixture.WaitFor(served)
     End Sub
 
     <Fact>
