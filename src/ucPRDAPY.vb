@@ -514,27 +514,21 @@ Public Class ucPRDAPY
         If fmStepsDesc.Dirty = True Then
             If fmStepsDesc.SaveFile() = False Then
                 MsgBox("Fail to load desc:" & fmStepsDesc.FileName)
-            Else
-                fmStepsDesc.Dirty = False
             End If
         End If
         'Save JCL original
         If fmJCLOriginal.Dirty = True Then
             If fmJCLOriginal.SaveFile() = False Then
                 MsgBox("Fail to load JCL Original:" & fmJCLOriginal.FileName)
-            Else
-                fmJCLOriginal.Dirty = False
             End If
         End If
         'Save Rules
         If fmStepsRules.Dirty = True Then
             If fmStepsRules.SaveFile() = False Then
                 MsgBox("Fail to load Rules:" & fmStepsRules.FileName)
-            Else
-                fmStepsRules.Dirty = False
             End If
         End If
-
+        ' SaveFile clears each editor's Dirty once it is saved; an editor whose save failed stays dirty.
         LockUnlockControls(Me, False, True)
         m_dostuff = False
     End Sub
