@@ -5,14 +5,10 @@ Imports TELTANORSystem.TELTANORNetBase
 Public Class MainWindowTests
     Private ReadOnly _main As JalnoTor.frmMain = JalnoTor.EntryPoint._frmMain
 
-    Private _dialogReturned As Boolean
+    Private _dialogReturned As Func(Of Boolean)
 
     Private Function OpenPreferences() As JalnoTor.frmPreferences
-        _dialogReturned = False
-        AppFixture.Post(Sub()
-                            _main.tsmMainTreeColor.PerformClick()
-                            _dialogReturned = True
-                        End Sub)
+        _dialogReturned = AppFixture.PostTracked(Sub() _main.tsmMainTreeColor.PerformClick())
         Dim prefs As Form = Nothing
         AppFixture.WaitFor(Function()
                                prefs = AppFixture.OpenForm("frmPreferences")
@@ -34,7 +30,7 @@ Public Class MainWindowTests
         AppFixture.UI(Sub() prefs.btnDefault.PerformClick())
         Assert.Equal(Color.White.ToArgb, AppFixture.UI(Function() prefs.treeMain.BackColor.ToArgb))
         AppFixture.UI(Sub() prefs.btnCancel.PerformClick())
-        AppFixture.WaitFor(Function() _dialogReturned)
+        AppFixture.WaitFor(_dialogReturned)
         Assert.Equal(Color.Navy.ToArgb, AppFixture.UI(Function() _main.tvFinance.BackColor.ToArgb))
         Assert.False(AppFixture.UI(Function() _main.tvFinance.Font.Bold))
 
