@@ -32,8 +32,9 @@ Public Class ReportTests
                           _report.PRDAPY.qtxtReptTitle.Text = "Month end"
                           _report.PRDAPY.qdatFromDate.Value = FyBegin.AddDays(14)
                       End Sub)
-        AppFixture.Post(Sub() _report.tlStrpBttnSubmit.PerformClick())
+        Dim submitted As Func(Of Boolean) = AppFixture.PostTracked(Sub() _report.tlStrpBttnSubmit.PerformClick())
         Dim message As String = AppFixture.TakeMessage()
+        AppFixture.WaitFor(submitted)
         Assert.Matches("^Job launched: Job #\d{5}$", message)
         Dim request As String = File.ReadAllText(Path.Combine(_data, "jobsched", message.Substring(19) & ".req"))
         Assert.StartsWith("PRD100ST.!PJSCH.!PACT", request)
