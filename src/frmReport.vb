@@ -154,13 +154,13 @@ Public Class frmReport
             Finally
             End Try
 
-            Dim c1 As String = "03"
-            Dim c2 As String = "01"
+            Dim strCmd As String = "03"
+            Dim strOption As String = "01"
 
             Select Case selTree.ToUpper
                 Case "PRDAPY"
-                    c1 = "03"
-                    c2 = "01"
+                    strCmd = "03"
+                    strOption = "01"
             End Select
 
             Try
@@ -191,7 +191,7 @@ Public Class frmReport
 
             ' Every occurrence of PRDAPY in the request is replaced, not just the report name.
             sndString = sndString.Replace("PRDAPY", "PRD100")
-            _JS01SocketProxy.SendCommand(New ServerCommandInfo(_JS01SocketProxy.TaskInfo, c1, c2, "00", "Y", sndString))
+            _JS01SocketProxy.SendCommand(New ServerCommandInfo(_JS01SocketProxy.TaskInfo, strCmd, strOption, "00", "Y", sndString))
 
             ' These loops block until ProcessReport or HandleTimeoutJS01SCB clears the shared
             ' flags. If neither fires, Submit never returns.
@@ -318,23 +318,21 @@ Public Class frmReport
                 End Select
         End Select
 
-        ' A reply of 300 characters gives aa = 2.34375, plus 1 for the partial chunk = 3.34375, so
-        ' three 128-character slices (128, 128, 44) are stored and intJobScriptEntries grows by
-        ' CInt(aa) = 3.
-        Dim txBuff As TELTANORSocketProxy = CType(sender, TELTANORSocketProxy)
-        Dim aa As Double = strInfo.Length / 128
-        If Not strInfo.Length Mod 128 = 0 Then aa += 1
+        ' A reply of 300 characters gives sliceCount = 2.34375, plus 1 for the partial chunk =
+        ' 3.34375, so three 128-character slices (128, 128, 44) are stored and intJobScriptEntries
+        ' grows by CInt(sliceCount) = 3.
+        Dim sliceCount As Double = strInfo.Length / 128
+        If Not strInfo.Length Mod 128 = 0 Then sliceCount += 1
 
         ' Preserve keeps the lines from earlier replies of the same submit and appends the new
         ' ones after them. The top slot is left empty, which ViewJobScript relies on by stopping
         ' one short of UBound.
-        ReDim Preserve holdJobScript(CInt(aa) + intJobScriptEntries)
-        For n As Double = 1 To aa
-            Dim str1 As String = getJobScriptLine(Strings.Mid(strInfo, 1 + (CInt(n) - 1) * 128, 128))
-            holdJobScript(CInt(n - 1) + intJobScriptEntries) = str1
+        ReDim Preserve holdJobScript(CInt(sliceCount) + intJobScriptEntries)
+        For n As Double = 1 To sliceCount
+            holdJobScript(CInt(n - 1) + intJobScriptEntries) = getJobScriptLine(Strings.Mid(strInfo, 1 + (CInt(n) - 1) * 128, 128))
         Next
 
-        intJobScriptEntries = intJobScriptEntries + CInt(aa)
+        intJobScriptEntries = intJobScriptEntries + CInt(sliceCount)
         ' The handler is dropped after the launch reply, the last of a submit's replies, and Submit
         ' adds it again for the next request.
         If MH.strCmd = "03" AndAlso MH.strOption = "00" Then RemoveHandler _JS01SCB.NotifyReceiveComplete, AddressOf ProcessReport
@@ -344,14 +342,12 @@ Public Class frmReport
     ''' A slice that is exactly "PACT" gets a " !" prefix and no line break. Every other slice is
     ''' trimmed, indented one space and ends with a newline.
     ''' </summary>
-    Private Function getJobScriptLine(ByVal s1 As String) As String
-        Dim str1 As String = ""
-        If s1 = "PACT" Then
-            str1 = str1 & " !" & s1.Trim
+    Private Function getJobScriptLine(ByVal slice As String) As String
+        If slice = "PACT" Then
+            Return " !" & slice.Trim
         Else
-            str1 = str1 & " " & s1.Trim & Environment.NewLine
+            Return " " & slice.Trim & Environment.NewLine
         End If
-        Return str1
     End Function
 #End Region
 
@@ -429,17 +425,17 @@ Public Class frmReport
 
                     .qtxtReptTitle.Text = Preset.BulkTagsValue("RepTitl", "")
 
-                    Dim datfrom1 As String = Preset.BulkTagsValue("DateFrom", "")
-                    Dim cu1 As Date
-                    ' cu1 is a Date, so IsDate is always true and TryParse always runs. A failed
-                    ' parse leaves cu1 at Date.MinValue.
-                    If IsDate(cu1) Then Call Date.TryParse(datfrom1, Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, cu1)
+                    Dim strDateFrom As String = Preset.BulkTagsValue("DateFrom", "")
+                    Dim datFrom As Date
+                    ' datFrom is a Date, so IsDate is always true and TryParse always runs. A failed
+                    ' parse leaves datFrom at Date.MinValue.
+                    If IsDate(datFrom) Then Call Date.TryParse(strDateFrom, Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, datFrom)
                     ' The range check keeps a failed or out-of-range date off the control, leaving
                     ' its current value.
-                    If cu1 >= .qdatFromDate.MinDate AndAlso cu1 <= .qdatFromDate.MaxDate Then .qdatFromDate.Value = cu1
-                    Dim datto1 As String = Preset.BulkTagsValue("DateTo", "")
-                    Dim cu2 As Date
-                    If IsDate(cu2) Then Call Date.TryParse(datto1, cu2)
+                    If datFrom >= .qdatFromDate.MinDate AndAlso datFrom <= .qdatFromDate.MaxDate Then .qdatFromDate.Value = datFrom
+                    Dim strDateTo As String = Preset.BulkTagsValue("DateTo", "")
+                    Dim datTo As Date
+                    If IsDate(datTo) Then Call Date.TryParse(strDateTo, datTo)
                 End With
             End If
 
