@@ -114,7 +114,7 @@ Public Class ucDistricts
         End Get
     End Property
 
-    Private Sub qbttnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
+    Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
         Dim item As Object
         If qlstBxFrom.SelectedItems.Count Then
             Dim I As Integer

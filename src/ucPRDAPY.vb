@@ -78,7 +78,7 @@ Public Class ucPRDAPY
         End Try
 
     End Sub
-    Private Sub tabSelections_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles tabSetup.SelectedIndexChanged
+    Private Sub tabSetup_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles tabSetup.SelectedIndexChanged
         'SET UP REPORT FOR GLDSYS OR APDSYS IF ONLY CONTROLLING DISTRICT IS SELECTED ELSE SET IT TO FINANCIAL TABLE.
         'Same sub call in CountySetup and PayableSetup.
         'this will mark the Districts tab with an *
@@ -664,7 +664,7 @@ Public Class ucPRDAPY
         MsgBox(buf, MsgBoxStyle.Information, "Latest Help Doc")
     End Sub
 
-    Private Sub DataGridView1_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvSteps.CellContentClick
+    Private Sub dgvSteps_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvSteps.CellContentClick
         Dim senderGrid = DirectCast(sender, DataGridView)
         If TypeOf senderGrid.Columns(e.ColumnIndex) Is DataGridViewButtonColumn AndAlso _
             e.RowIndex >= 0 Then
