@@ -230,8 +230,6 @@ Module EntryPoint
 
     Friend Sub LoadMasterFiles()
 
-        Dim received As Boolean = False
-
         Select Case TELTANORGlobal.GetCmdLineValue("input-file")
             Case "PRDAPY"
                 TELTANORNetBase.QSSXDSProxy.ADDMF("GLDSYS.DISTRICT", " ")
@@ -275,7 +273,7 @@ Module EntryPoint
             ex = e.Exception
 
             Dim strEMessage As String
-            Dim strState, strMsgCap As String
+            Dim strState As String
 
             strEMessage = TELTANORNetBase.TELTANORExceptionManager.GetExceptionDetail(ex)
             strState = "An exception has occurred in the program. " & vbCrLf & vbCrLf & _
@@ -467,10 +465,8 @@ Module EntryPoint
     ''' </summary>
     Private Sub _XDSCallBack_DoneGettingSettings(ByVal sender As Object, ByVal settingsEntry() As TELTANORSystem.TELTANORNetBase.QSSXDSProxy.SettingsEntryNET) Handles _XDSCallBack.DoneGettingSettings
         Dim strValue As String
-        Dim I As Integer
         Try
             strValue = TELTANORNetBase.QSSXDSProxy.SettingValue("GENERAL", "MainTreeForeColor", "")
-            I += 1
             If IsNumeric(strValue) = True Then
                 If strValue <> "0" Then
                     ' FromArgb takes a packed ARGB value. A value of 0 would be fully transparent,
@@ -484,7 +480,6 @@ Module EntryPoint
             End If
 
             strValue = TELTANORNetBase.QSSXDSProxy.SettingValue("GENERAL", "MainTreeBackColor", "")
-            I += 1
             If IsNumeric(strValue) = True Then
                 If strValue <> "0" Then
                     SettingsTreeBackColor = System.Drawing.Color.FromArgb(CInt(strValue))
@@ -496,7 +491,6 @@ Module EntryPoint
             End If
 
             strValue = TELTANORNetBase.QSSXDSProxy.SettingValue("GENERAL", "MainTreeBold", "True")
-            I += 1
             ' Only the exact text "True" turns bold on, and a missing setting defaults to "True".
             If strValue = "True" Then
                 SettingsTreeBold = True

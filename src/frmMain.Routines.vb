@@ -379,14 +379,14 @@ Partial Public Class frmMain
         Dim tmpValue As String
 
         'main form height, width, top, left
-        Me.Height = QSSXDSProxy.SettingValue("GENERAL", "FRMMAIN-HEIGHT", CStr(597))
-        Me.Width = QSSXDSProxy.SettingValue("GENERAL", "FRMMAIN-WIDTH", CStr(818))
+        Me.Height = QSSXDSProxy.SettingValue("GENERAL", "FRMMAIN-HEIGHT", "597")
+        Me.Width = QSSXDSProxy.SettingValue("GENERAL", "FRMMAIN-WIDTH", "818")
         ' TOP fills X and LEFT fills Y, matching how SaveSettings wrote them.
-        tmpLocation.X = QSSXDSProxy.SettingValue("GENERAL", "FRMMAIN-TOP", CStr(0))
-        tmpLocation.Y = QSSXDSProxy.SettingValue("GENERAL", "FRMMAIN-LEFT", CStr(0))
+        tmpLocation.X = QSSXDSProxy.SettingValue("GENERAL", "FRMMAIN-TOP", "0")
+        tmpLocation.Y = QSSXDSProxy.SettingValue("GENERAL", "FRMMAIN-LEFT", "0")
         Me.Location = tmpLocation
 
-        tmpValue = CStr(QSSXDSProxy.SettingValue("GENERAL", "DEFAULTTAB", CStr(0)))
+        tmpValue = QSSXDSProxy.SettingValue("GENERAL", "DEFAULTTAB", "0")
 
         Call ApplySettingFormLocSize(frmReportLocSize, "FrmReportLocSize", "")
 

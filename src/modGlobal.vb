@@ -32,8 +32,8 @@ Module modGlobal
         Return QSSXDSProxy.AddSettingsUpdate("GENERAL", name, String.Join(",", locSize.X, locSize.Y, locSize.Width, locSize.Height), name, False)
     End Function
 
-    Friend Sub ApplySettingFormLocSize(ByRef locSize As Rectangle, ByVal name As String, ByVal x As String)
-        Dim parts() As String = QSSXDSProxy.SettingValue("GENERAL", name, "").Split(","c)
+    Friend Sub ApplySettingFormLocSize(ByRef locSize As Rectangle, ByVal name As String, ByVal defaultValue As String)
+        Dim parts() As String = QSSXDSProxy.SettingValue("GENERAL", name, defaultValue).Split(","c)
         If parts.Length = 4 Then locSize = New Rectangle(CInt(parts(0)), CInt(parts(1)), CInt(parts(2)), CInt(parts(3)))
     End Sub
 End Module
