@@ -1002,9 +1002,9 @@ Public NotInheritable Class PRDProcessServerCalls
         If (sfi.ExecuteExeAsUser.Trim.Length > 0) Then TmpText += " -ru " & ShellQuote(sfi.ExecuteExeAsUser.TrimEnd) '          APPUSER must be setup authorized user on
         ' {0:00} gives at least two digits: 5 becomes "05" and 123 stays "123". No range check
         ' is made here; only the -1 default leaves the option out.
-        If (sfi.ExecuteNice > -1) Then TmpText += " -n " & String.Format(String.Format("{0:00}", sfi.ExecuteNice)) '                 value 0 - 19 with number > decremented priority
+        If (sfi.ExecuteNice > -1) Then TmpText += " -n " & String.Format("{0:00}", sfi.ExecuteNice) '                 value 0 - 19 with number > decremented priority
         ' {0:0000} gives at least four digits; 42 becomes "0042".
-        If (sfi.ExecuteStartPriority > -1) Then TmpText += " -p " & String.Format(String.Format("{0:0000}", sfi.ExecuteStartPriority)) '             value 0 - 9999 with value > decremented priority
+        If (sfi.ExecuteStartPriority > -1) Then TmpText += " -p " & String.Format("{0:0000}", sfi.ExecuteStartPriority) '             value 0 - 9999 with value > decremented priority
         If (sfi.ExecuteQueueName.Trim.Length > 0) Then TmpText += " -q " & ShellQuote(sfi.ExecuteQueueName.TrimEnd) '        value must be a valid direct executable queue
         If (sfi.ExecuteTitle.Trim.Length > 0) Then TmpText += " -t " & ShellQuote(sfi.ExecuteTitle.TrimEnd)
         If (sfi.ExecuteDateTime.Trim.Length > 0) Then TmpText += " -at " & ShellQuote(sfi.ExecuteDateTime.TrimEnd)
