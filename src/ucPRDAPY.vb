@@ -409,9 +409,9 @@ Public Class ucPRDAPY
         End If
     End Function
     Private Sub DoLoad()
-        Static m_dostuff As Boolean = False
-        If m_dostuff = True Then Exit Sub
-        m_dostuff = True
+        Static m_inProgress As Boolean = False
+        If m_inProgress = True Then Exit Sub
+        m_inProgress = True
         btnRename.Enabled = False
         btnSave.Enabled = False
         btnCopy.Enabled = True
@@ -498,16 +498,16 @@ Public Class ucPRDAPY
             fmStepsRules.CanModifyText = False
             fmJCLOriginal.CanModifyText = False
         End If
-        m_dostuff = False
+        m_inProgress = False
         dgvSteps.Rows.Clear()
         dgvSteps.Rows.Add("APYEXTRACT")
         dgvSteps.Rows.Add("APYPRINT")
 
     End Sub
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
-        Static m_dostuff As Boolean = False
-        If m_dostuff = True Then Exit Sub
-        m_dostuff = True
+        Static m_inProgress As Boolean = False
+        If m_inProgress = True Then Exit Sub
+        m_inProgress = True
         LockUnlockControls(Me, True, True)
         'Save profile structure
         'Save Profile description
@@ -530,7 +530,7 @@ Public Class ucPRDAPY
         End If
         ' SaveFile clears each editor's Dirty once it is saved; an editor whose save failed stays dirty.
         LockUnlockControls(Me, False, True)
-        m_dostuff = False
+        m_inProgress = False
     End Sub
     Private Sub fileMaint_TextChanged(sender As Object) _
     Handles fmJCLOriginal.TextDirty, fmStepsDesc.TextDirty, fmStepsRules.TextDirty
